@@ -396,7 +396,7 @@ WhatHappened:
             chkCenterPage.CheckState = CheckState.Unchecked
         End If
 
-        bResult = GetSetting(YSUtil_GetAppTitle, m_section, "CollateImages", False)
+        bResult = GetSetting(YSUtil_GetAppTitle, m_section, "Collate", False)
         If bResult Then
             chkCollate.CheckState = CheckState.Checked
         Else
@@ -412,6 +412,7 @@ WhatHappened:
 
         chkRemoveEmailHeaderWanted.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "RemoveEmailHeaderWanted", "0"), CheckState)
         chkPageNumbersWanted.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "PageNumbersWanted", "0"), CheckState)
+        chkIncludeAccountNameWanted.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "IncludeAccountNameWanted", "0"), CheckState)
 
         ' The default 0 replaces the designer value of 255 whenever no pause has been stored.
         txtPauseForSeconds.Text = GetSetting(YSUtil_GetAppTitle, m_section, "PauseForSeconds", 0)
@@ -660,15 +661,15 @@ WhatHappened:
         HandleMouseMove(controlName)
     End Sub
 
-    Private Sub frmInvokingPrintOnDemand_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frmInvokingPrintOnDemand_MouseMove(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles frmInvokingPrintOnDemand.MouseMove
         HandleMouseMove(frmInvokingPrintOnDemand.Name)
     End Sub
 
-    Private Sub frmOptionalTemporaryPrintingFolder_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frmOptionalTemporaryPrintingFolder_MouseMove(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles frmOptionalTemporaryPrintingFolder.MouseMove
         HandleMouseMove(frmOptionalTemporaryPrintingFolder.Name)
     End Sub
 
-    Private Sub frmImageOptions_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frmImageOptions_MouseMove(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles frmImageOptions.MouseMove
         HandleMouseMove(frmImageOptions.Name)
     End Sub
 
@@ -710,6 +711,10 @@ WhatHappened:
     End Sub
 
     Private Sub ChkPageNumbersWanted_CheckedChanged(sender As Object, e As EventArgs) Handles chkPageNumbersWanted.CheckedChanged
+        SetDirty()
+    End Sub
+
+    Private Sub ChkIncludeAccountNameWanted_CheckedChanged(sender As Object, e As EventArgs) Handles chkIncludeAccountNameWanted.CheckedChanged
         SetDirty()
     End Sub
 
