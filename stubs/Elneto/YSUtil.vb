@@ -29,10 +29,8 @@ Namespace ElnetoShared
                         keyName = Trim(part)
                 End Select
             Next
-            Dim names = [Enum].GetNames(GetType(Keys))
-            Dim found = Array.FindIndex(names, Function(name) String.Equals(name, keyName, StringComparison.OrdinalIgnoreCase))
-            If found < 0 Then Return Nothing
-            keystroke.Key = CType([Enum].Parse(GetType(Keys), names(found)), Keys)
+            If Not [Enum].GetNames(GetType(Keys)).Contains(keyName, StringComparer.OrdinalIgnoreCase) Then Return Nothing
+            keystroke.Key = CType([Enum].Parse(GetType(Keys), keyName, True), Keys)
             Return keystroke
         End Function
 

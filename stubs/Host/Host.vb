@@ -4,7 +4,7 @@
 ' writes each message it is sent on standard output.
 Public Class Host
 
-    Private WithEvents m_window As New Form With {.Text = "PrintOnDemand", .ClientSize = New Size(480, 480)}
+    Private m_window As New Form With {.Text = "PrintOnDemand", .ClientSize = New Size(480, 480)}
     Private m_panel As New PrintOnDemandProp.UC1
     Private m_helpLine As New Label With {.Dock = DockStyle.Bottom, .Height = 40}
     Private WithEvents cmdOK As New Button With {.Text = "OK"}
@@ -29,7 +29,7 @@ Public Class Host
     ' Asks for the hotkey in an InputBox; text that is no hotkey, or Cancel, leaves the keystroke as it was.
     Public Function ChooseHotkey(section As String, ByRef keystroke As KeyStroke) As MsgBoxResult
         Dim answer = InputBox("Hotkey, such as F8 or Ctrl+Shift+P:", section, YSUtil_GetHotkeyDisplayText(keystroke))
-        Dim chosen = If(answer = "", Nothing, YSUtil_ConvertToHotkey(answer))
+        Dim chosen = YSUtil_ConvertToHotkey(answer)
         If chosen Is Nothing Then Return MsgBoxResult.Cancel
         keystroke = chosen
         Return MsgBoxResult.Ok
