@@ -145,6 +145,7 @@ Imports ElnetoShared.YSUtil
 
         ' The print method dialog is modal and does not mark the panel dirty.
         frmPrintMethod.ShowDialog()
+        frmPrintMethod.Dispose()
 
     End Sub
 
@@ -338,10 +339,9 @@ Imports ElnetoShared.YSUtil
             SaveSetting(YSUtil_GetAppTitle, m_section, "Collate", False)
         End If
 
-        ' The copies text is stored exactly as typed. LoadValues converts it with CType to
-        ' Integer, so text that is not a number raises an error there and the rest of that load is
-        ' skipped.
-        SaveSetting(YSUtil_GetAppTitle, m_section, "NumberOfCopies", txtNumberOfCopies.Text)
+        ' LoadValues converts the copies text with CType to Integer, so, as with the pause below,
+        ' text that is not a number is not saved and the previously stored value stays in effect.
+        If IsNumeric(txtNumberOfCopies.Text) Then SaveSetting(YSUtil_GetAppTitle, m_section, "NumberOfCopies", txtNumberOfCopies.Text)
 
         ' A non-numeric pause is not saved, so the previously stored value stays in effect.
         ' IsNumeric also accepts values such as "1.5" or "-3".

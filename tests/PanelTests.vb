@@ -61,16 +61,18 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub ApplyWithoutEngineSavesButKeepsTheStoredPauseOverANonNumericOne()
+    Public Sub ApplyWithoutEngineSavesButKeepsTheStoredPauseAndCopiesOverNonNumericOnes()
         SaveSetting(YSUtil_GetAppTitle, Section, "PauseForSeconds", "5")
+        SaveSetting(YSUtil_GetAppTitle, Section, "NumberOfCopies", "2")
         Host.Engine = Nothing
         Dim panel = ShowPanel()
         panel.txtPauseForSeconds.Text = "soon"
+        panel.txtNumberOfCopies.Text = "two"
         panel.chkCollate.Checked = True
 
         panel.Apply()
 
-        Assert.Equal({"5", "True"}, {Stored("PauseForSeconds"), Stored("Collate")})
+        Assert.Equal({"5", "2", "True"}, {Stored("PauseForSeconds"), Stored("NumberOfCopies"), Stored("Collate")})
         Assert.False(panel.Dirty)
     End Sub
 
