@@ -101,26 +101,19 @@ Imports ElnetoShared.YSUtil
         ' The host receives this local variable. The field and label change only when the dialog
         ' returns Ok, so Cancel leaves the current hotkey as it was.
         Dim keystroke = m_hotkeyKeystrokeBoth
-        ' This is a late-bound call on the host, and its result is converted to MsgBoxResult
-        ' below.
-        Dim dResult = m_host.ChooseHotkey(m_section, keystroke)
-        Dim r = CType(dResult, MsgBoxResult)
-        If r = MsgBoxResult.Ok Then
+        ' This is a late-bound call on the host.
+        If m_host.ChooseHotkey(m_section, keystroke) = MsgBoxResult.Ok Then
             m_hotkeyKeystrokeBoth = keystroke
-            Dim sHotKey = YSUtil_GetHotkeyDisplayText(keystroke)
-            lblBothHotkey.Text = sHotKey
+            lblBothHotkey.Text = YSUtil_GetHotkeyDisplayText(keystroke)
             SetDirty()
         End If
     End Sub
 
     Private Sub cmdChooseAttachmentsHotkeys_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdChooseAttachmentsHotkeys.Click
         Dim keystroke = m_hotkeyKeystrokeAttachments
-        Dim dResult = m_host.ChooseHotkey(m_section, keystroke)
-        Dim r = CType(dResult, MsgBoxResult)
-        If r = MsgBoxResult.Ok Then
+        If m_host.ChooseHotkey(m_section, keystroke) = MsgBoxResult.Ok Then
             m_hotkeyKeystrokeAttachments = keystroke
-            Dim sHotKey = YSUtil_GetHotkeyDisplayText(keystroke)
-            lblAttachmentsHotkey.Text = sHotKey
+            lblAttachmentsHotkey.Text = YSUtil_GetHotkeyDisplayText(keystroke)
             SetDirty()
         End If
     End Sub
@@ -128,12 +121,9 @@ Imports ElnetoShared.YSUtil
     Private Sub cmdChooseEmailHotkeys_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdChooseEmailHotkeys.Click
 
         Dim keystroke = m_hotkeyKeystrokeEmail
-        Dim dResult = m_host.ChooseHotkey(m_section, keystroke)
-        Dim r = CType(dResult, MsgBoxResult)
-        If r = MsgBoxResult.Ok Then
+        If m_host.ChooseHotkey(m_section, keystroke) = MsgBoxResult.Ok Then
             m_hotkeyKeystrokeEmail = keystroke
-            Dim sHotKey = YSUtil_GetHotkeyDisplayText(keystroke)
-            lblEmailHotkey.Text = sHotKey
+            lblEmailHotkey.Text = YSUtil_GetHotkeyDisplayText(keystroke)
             SetDirty()
         End If
 
@@ -186,8 +176,7 @@ Imports ElnetoShared.YSUtil
         ' mark the panel dirty nor notify the host.
         m_initializing = True
 
-        Dim myObject As Object = Me
-        YSUtil_SetTheme(myObject)
+        YSUtil_SetTheme(Me)
 
         ' Language strings must be loaded first, because LoadHelpText and
         ' SetControlsWithLocalStrings both read m_langStrings.
