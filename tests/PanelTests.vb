@@ -9,8 +9,7 @@ Public Class PanelTests
         Dim panel As New UC1
         panel.BackColor = Color.Red
         panel.frmImageOptions.Text = ""
-        Dim theHost As Object = Host
-        panel.SetHost(theHost)
+        panel.SetHost(Host)
         Dim window As New Form
         window.Controls.Add(panel)
         window.Show()

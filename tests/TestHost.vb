@@ -57,8 +57,7 @@ Public MustInherit Class PanelTestBase
     ' Creates the panel, hands it the host and shows it on a window, as the host does.
     Protected Function ShowPanel() As UC1
         Dim panel As New UC1
-        Dim theHost As Object = Host
-        panel.SetHost(theHost)
+        panel.SetHost(Host)
         Dim window As New Form
         window.Controls.Add(panel)
         window.Show()

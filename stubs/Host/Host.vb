@@ -22,8 +22,7 @@ Public Class Host
         buttons.Controls.AddRange({cmdCancel, cmdApply, cmdOK})
         m_panel.Dock = DockStyle.Fill
         m_window.Controls.AddRange({m_panel, m_helpLine, buttons})
-        Dim theHost As Object = Me
-        m_panel.SetHost(theHost)
+        m_panel.SetHost(Me)
     End Sub
 
     ' Asks for the hotkey in an InputBox; text that is no hotkey, or Cancel, leaves the keystroke as it was.
