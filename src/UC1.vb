@@ -368,7 +368,7 @@ WhatHappened:
         Dim lastLineNumber As Integer = 2
         Dim saveFolder As String
 
-        Dim tempString As String
+        Dim storedHotkeyText As String
         ' GetSetting returns text, so the default True goes in as "True" and the result is
         ' converted back to Boolean.
         Dim bResult As Boolean = GetSetting(YSUtil_GetAppTitle, m_section, "FitToResize", True)
@@ -422,22 +422,22 @@ WhatHappened:
         lastLineNumber = 8
 
         chkEnablePrintEmailHotkey.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "EnablePrintEmailHotkey", "0"), CheckState)
-        tempString = GetSetting(YSUtil_GetAppTitle, m_section, "HotkeyKeystrokeEmail", "F8")
+        storedHotkeyText = GetSetting(YSUtil_GetAppTitle, m_section, "HotkeyKeystrokeEmail", "F8")
 
-        m_hotkeyKeystrokeEmail = YSUtil_ConvertToHotkey(tempString)
+        m_hotkeyKeystrokeEmail = YSUtil_ConvertToHotkey(storedHotkeyText)
         ' The label shows the stored text as it is, replacing the localized text set by
         ' SetControlsWithLocalStrings.
-        lblEmailHotkey.Text = tempString
+        lblEmailHotkey.Text = storedHotkeyText
         lastLineNumber = 10
 
         chkEnablePrintEmailButton.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "EnablePrintEmailButton", "1"), CheckState)
 
         lastLineNumber = 12
         chkEnablePrintAttachmentsHotkey.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "EnablePrintAttachmentsHotkey", "0"), CheckState)
-        tempString = GetSetting(YSUtil_GetAppTitle, m_section, "HotkeyKeystrokeAttachments", "F9")
+        storedHotkeyText = GetSetting(YSUtil_GetAppTitle, m_section, "HotkeyKeystrokeAttachments", "F9")
 
-        m_hotkeyKeystrokeAttachments = YSUtil_ConvertToHotkey(tempString)
-        lblAttachmentsHotkey.Text = tempString
+        m_hotkeyKeystrokeAttachments = YSUtil_ConvertToHotkey(storedHotkeyText)
+        lblAttachmentsHotkey.Text = storedHotkeyText
         lastLineNumber = 14
 
         chkEnablePrintAttachmentsButton.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "EnablePrintAttachmentsButton", "1"), CheckState)
@@ -445,9 +445,9 @@ WhatHappened:
         lastLineNumber = 16
 
         chkEnablePrintBothHotkey.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "EnablePrintBothHotkey", "0"), CheckState)
-        tempString = GetSetting(YSUtil_GetAppTitle, m_section, "HotkeyKeystrokeBoth", "F7")
-        m_hotkeyKeystrokeBoth = YSUtil_ConvertToHotkey(tempString)
-        lblBothHotkey.Text = tempString
+        storedHotkeyText = GetSetting(YSUtil_GetAppTitle, m_section, "HotkeyKeystrokeBoth", "F7")
+        m_hotkeyKeystrokeBoth = YSUtil_ConvertToHotkey(storedHotkeyText)
+        lblBothHotkey.Text = storedHotkeyText
         lastLineNumber = 18
 
         chkEnablePrintBothButton.CheckState = CType(GetSetting(YSUtil_GetAppTitle, m_section, "EnablePrintBothButton", "1"), CheckState)
